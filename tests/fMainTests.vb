@@ -120,14 +120,10 @@ Public Class fMainTests
 
     <Fact>
     Public Sub AboutShowsTitleAndVersion()
-        Dim frmAbout As fAbout = Nothing
-        WhileModal(AddressOf m_frmMain.tsbAbout.PerformClick,
-                   Sub(f)
-                       frmAbout = DirectCast(f, fAbout)
-                       Assert.Equal(m_frmMain.Text, frmAbout.lblTitle.Text)
-                       Assert.Contains(GetType(fMain).Assembly.GetName().Version.ToString(), frmAbout.lblVersion.Text)
-                       frmAbout.btnOK.PerformClick()
-                   End Sub)
+        Dim frmAbout As fAbout = DirectCast(WhileModal(AddressOf m_frmMain.tsbAbout.PerformClick,
+                                                       Sub(f) DirectCast(f, fAbout).btnOK.PerformClick()), fAbout)
+        Assert.Equal(m_frmMain.Text, frmAbout.lblTitle.Text)
+        Assert.Contains(GetType(fMain).Assembly.GetName().Version.ToString(), frmAbout.lblVersion.Text)
         Assert.False(frmAbout.Visible)
     End Sub
 
