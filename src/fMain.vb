@@ -207,8 +207,8 @@ Public Class fMain
 
                             Case Else
                                 If Not reader.IsEmptyElement Then
-                                    reader.ReadStartElement()
-                                    reader.ReadContentAsString()
+                                    ' 跳过未知节点及其子节点，停在其结束标记上
+                                    reader.ReadSubtree().Close()
                                 End If
                         End Select
 

@@ -47,10 +47,13 @@ Public Class fMainTests
                                 Where fi.FieldType Is GetType(String) Select CStr(fi.GetValue(frmBox)))
     End Function
 
-    Private Sub subscribe(ByVal index As Integer)
+    ''' <summary>
+    ''' 选择第 index 个源并订阅，返回其间弹出的消息框中的文字(没有消息框则为 Nothing)
+    ''' </summary>
+    Private Function subscribe(ByVal index As Integer) As String
         m_frmMain.tscRssSources.SelectedIndex = index
-        m_frmMain.tsbSubscribeRssFeed.PerformClick()
-    End Sub
+        Return MessageOf(AddressOf m_frmMain.tsbSubscribeRssFeed.PerformClick)
+    End Function
 
     <Fact>
     Public Sub LoadsSourcesFromRssConf()
@@ -62,7 +65,7 @@ Public Class fMainTests
 
     <Fact>
     Public Sub SubscribeListsTheFeedItems()
-        subscribe(0)
+        Assert.Null(subscribe(0))
         Assert.Equal(3, m_frmMain.RssItems.Count)
         Dim item As RssItemInfo = m_frmMain.RssItems(0)
         Assert.Equal("[字幕组] 星之旅人 第01话 [1080P][简体]", item.Title)
@@ -88,7 +91,7 @@ Public Class fMainTests
     <Fact>
     Public Sub SubscribeToAWrongAddressWarnsAndEmptiesTheList()
         subscribe(0)
-        Assert.Contains("missing", MessageOf(Sub() subscribe(1)))
+        Assert.Contains("missing", subscribe(1))
         Assert.Equal(0, m_frmMain.lvFeedItems.Items.Count)
     End Sub
 
