@@ -133,7 +133,7 @@ Public Class fMain
 
         ' 初始化 xml 解析器
 
-        Dim reader As XmlReader
+        Dim reader As XmlReader = Nothing
 
         Dim objInfoNode As String
 
@@ -230,11 +230,11 @@ Public Class fMain
 
             End While
 
-            reader.Close()
-
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        Finally
+            If reader IsNot Nothing Then reader.Close()
         End Try
 
         ' 将解析后得到的数据加载到列表中
