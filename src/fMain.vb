@@ -276,7 +276,11 @@ Public Class fMain
     Private Sub tsbLoadPage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbLoadPage.Click
         If lvFeedItems.SelectedItems.Count > 0 Then
             fPageViewer.Show()
-            fPageViewer.Browser.DocumentText = m_colRssItems(lvFeedItems.SelectedIndices(0)).Description
+            ' 去掉描述中的脚本等活动内容，链接协议与 isWebLink 相同
+            Dim objSanitizer As New Ganss.Xss.HtmlSanitizer()
+            objSanitizer.AllowedSchemes.Add(Uri.UriSchemeFtp)
+            objSanitizer.AllowedSchemes.Add("magnet")
+            fPageViewer.Browser.DocumentText = objSanitizer.Sanitize(m_colRssItems(lvFeedItems.SelectedIndices(0)).Description)
             fPageViewer.Browser.Refresh()
         End If
     End Sub
