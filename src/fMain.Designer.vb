@@ -30,7 +30,7 @@ Partial Class fMain
         Me.tsbOpenPage = New System.Windows.Forms.ToolStripButton()
         Me.tsbCopyLink = New System.Windows.Forms.ToolStripButton()
         Me.tsbOpenLink = New System.Windows.Forms.ToolStripButton()
-        Me.ToolStripButton2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.tsbRssSourceSettings = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.tsbAbout = New System.Windows.Forms.ToolStripButton()
@@ -41,7 +41,7 @@ Partial Class fMain
         'ToolStrip1
         '
         Me.ToolStrip1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tscRssSources, Me.tsbSubscribeRssFeed, Me.ToolStripSeparator2, Me.tsbLoadPage, Me.tsbOpenPage, Me.tsbCopyLink, Me.tsbOpenLink, Me.ToolStripButton2, Me.tsbRssSourceSettings, Me.ToolStripSeparator1, Me.tsbAbout})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tscRssSources, Me.tsbSubscribeRssFeed, Me.ToolStripSeparator2, Me.tsbLoadPage, Me.tsbOpenPage, Me.tsbCopyLink, Me.tsbOpenLink, Me.ToolStripSeparator3, Me.tsbRssSourceSettings, Me.ToolStripSeparator1, Me.tsbAbout})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(730, 25)
@@ -105,10 +105,10 @@ Partial Class fMain
         Me.tsbOpenLink.Size = New System.Drawing.Size(23, 22)
         Me.tsbOpenLink.Text = "打开链接"
         '
-        'ToolStripButton2
+        'ToolStripSeparator3
         '
-        Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Size = New System.Drawing.Size(6, 25)
+        Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, 25)
         '
         'tsbRssSourceSettings
         '
@@ -160,7 +160,7 @@ Partial Class fMain
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
     Friend WithEvents tscRssSources As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents tsbSubscribeRssFeed As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents tsbRssSourceSettings As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents tsbAbout As System.Windows.Forms.ToolStripButton
