@@ -135,8 +135,6 @@ Public Class fMain
 
         Dim reader As XmlReader = Nothing
 
-        Dim objInfoNode As String
-
         Try
             reader = XmlReader.Create(filename)
 
@@ -163,9 +161,7 @@ Public Class fMain
 
                         ' 获取节点名
 
-                        objInfoNode = reader.Name.ToLower()
-
-                        Select Case objInfoNode
+                        Select Case reader.Name.ToLower()
                             Case "title"
                                 reader.ReadStartElement()
                                 itmRss.Title = reader.ReadContentAsString()
